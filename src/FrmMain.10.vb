@@ -2,7 +2,7 @@ Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
 
 #Region " Draw routines "
-    Public Sub DrawScoreCard(ByVal IsStats As Boolean)
+    Public Sub DrawScoreCard(Optional ByVal IsStats As Boolean = False)
         CBXScoreFix.Hide()
         Me.PanelStats.Visible = IsStats
         If Me.PanelStats.Visible = True Then Me.PanelStats.BringToFront()
@@ -19,11 +19,11 @@ Partial Public Class FrmMain
         Dim TotDist2 As Double
         Dim RedPen As Pen
         Dim Font2 As System.Drawing.Font
-        Dim CellHeight As Double = ScoreCard.Height / 10
+        Dim CellHeight As Single = ScoreCard.Height / 10
         ' These starting sizes are only kept by the landscape card. Its width holds 1.85 label
         ' cells, 9 hole cells and a 1.4 Out/In cell, which is 12.25 of the 12.5 cells. For a 320
         ' pixel card, CellWidth is 25.6, ColWidth is 47 and the Out cell is 36.
-        Dim CellWidth As Double = ScoreCard.Width / 12.5
+        Dim CellWidth As Single = ScoreCard.Width / 12.5
         Dim Inset As Short = 5 * ScreenXRatio
         Dim ColWidth As Short = CellWidth * 1.85
         Dim CurY As Short
@@ -60,7 +60,7 @@ Partial Public Class FrmMain
                 CellWidth = (ScoreCard.Width - Inset * 2) / 8
                 ' The grey shadow is offset and must be drawn before the WhiteSmoke card, which
                 ' covers all of it except the offset edge.
-                g.FillRectangle(New SolidBrush(Color.DimGray), Inset + (5 * ScreenXRatio), Inset + (5 * ScreenYRatio), ScoreCard.Width - Inset * 2, Rows * CellHeight)
+                g.FillRectangle(New SolidBrush(Color.DimGray), Inset + CSng(5 * ScreenXRatio), Inset + CSng(5 * ScreenYRatio), ScoreCard.Width - Inset * 2, Rows * CellHeight)
                 g.FillRectangle(New SolidBrush(Color.WhiteSmoke), Inset, Inset, ScoreCard.Width - Inset * 2, Rows * CellHeight)
                 SFormat.Alignment = StringAlignment.Center
                 SFormat.LineAlignment = StringAlignment.Center
@@ -128,13 +128,13 @@ Partial Public Class FrmMain
                 ' the overall row.
                 g.DrawLine(RedPen, Inset, Inset + ((Rows - 2) * CellHeight), ScoreCard.Width - Inset, Inset + ((Rows - 2) * CellHeight))
                 g.DrawLine(RedPen, Inset, Inset + ((Rows - 1) * CellHeight), ScoreCard.Width - Inset, Inset + ((Rows - 1) * CellHeight))
-                g.DrawLine(BlackPen, Inset + (CellWidth * 0.9), Inset, Inset + (CellWidth * 0.9), Inset + ((Rows - 2) * CellHeight))
+                g.DrawLine(BlackPen, Inset + (CellWidth * 0.9F), Inset, Inset + (CellWidth * 0.9F), Inset + ((Rows - 2) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 2), Inset, Inset + (CellWidth * 2), Inset + ((Rows - 1) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 3), Inset, Inset + (CellWidth * 3), Inset + ((Rows - 1) * CellHeight))
                 ' This heavy vertical separates holes 1 to 9 from holes 10 to 18. It stops above
                 ' the overall row.
                 g.DrawLine(RedPen, Inset + (CellWidth * 4), Inset, Inset + (CellWidth * 4), Inset + ((Rows - 1) * CellHeight))
-                g.DrawLine(BlackPen, Inset + (CellWidth * 4.9), Inset, Inset + (CellWidth * 4.9), Inset + ((Rows - 2) * CellHeight))
+                g.DrawLine(BlackPen, Inset + (CellWidth * 4.9F), Inset, Inset + (CellWidth * 4.9F), Inset + ((Rows - 2) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 6), Inset, Inset + (CellWidth * 6), Inset + (Rows * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 7), Inset, Inset + (CellWidth * 7), Inset + (Rows * CellHeight))
 
@@ -152,7 +152,7 @@ Partial Public Class FrmMain
                 Col2.Width = Col1.Width - (8 * ScreenXRatio)
                 Col3.Width = Col2.Width
                 Col4.Width = Col2.Width
-                g.FillRectangle(New SolidBrush(Color.DimGray), Inset + (5 * ScreenXRatio), Inset + (5 * ScreenYRatio), ScoreCard.Width - Inset * 2, 9 * CellHeight)
+                g.FillRectangle(New SolidBrush(Color.DimGray), Inset + CSng(5 * ScreenXRatio), Inset + CSng(5 * ScreenYRatio), ScoreCard.Width - Inset * 2, 9 * CellHeight)
                 g.FillRectangle(New SolidBrush(Color.WhiteSmoke), Inset, Inset, ScoreCard.Width - Inset * 2, 9 * CellHeight)
                 g.DrawRectangle(BlackPen, Inset, Inset, ScoreCard.Width - Inset * 2, 9 * CellHeight)
                 ' Row 4 is a spacer between the front-nine block (rows 0 to 3) and the back-nine

@@ -27,7 +27,7 @@ Partial Public Class FrmMain
         Dim Theta As Double
         Dim Tag As Integer
     End Structure
-    Class SYSTEM_POWER_STATUS_EX
+    <StructLayout(LayoutKind.Sequential)> Class SYSTEM_POWER_STATUS_EX
         Public ACLineStatus As Byte
         Public BatteryFlag As Byte
         Public BatteryLifePercent As Byte

@@ -173,6 +173,36 @@ Partial Public Class FrmMain
         GPSTimer.Enabled = StillRunning
     End Sub
 
+    ''' <summary>
+    ''' Reads the NMEA sentences that arrived on sPort. A line without its end yet waits in LastLine
+    ''' for the next read. Only a valid fix ($GPGGA quality above 0, $GPRMC status A) moves MyPoint.
+    ''' </summary>
+    Private Sub GetGPSPosition()
+        Dim Lines() As String = (LastLine & sPort.Read(0, 0)).Split(ControlChars.Lf)
+        LastLine = Lines(Lines.Length - 1)
+        For n As Integer = 0 To Lines.Length - 2
+            Dim Words() As String = Lines(n).Trim().Split(","c)
+            Dim LatAt As Integer = 0
+            If Words(0) = "$GPGGA" AndAlso Words.Length > 8 AndAlso Val(Words(6)) > 0 Then
+                LatAt = 2
+                Qual = Words(6)
+                Satelites = CInt(Val(Words(7)))
+                HDOP = Val(Words(8))
+                ' HDOP 1 or better shows as 99%, HDOP 2 as 50%.
+                SatQuality = Math.Min(99, 100 / HDOP)
+                LblGPS.Text = "GPS " & SatQuality.ToString("0") & "%"
+            ElseIf Words(0) = "$GPRMC" AndAlso Words.Length > 6 AndAlso Words(2) = "A" Then
+                LatAt = 3
+            End If
+            If LatAt > 0 Then
+                MyPoint.Lat = ConvertLongLatToDouble(Val(Words(LatAt)))
+                If Words(LatAt + 1) = "S" Then MyPoint.Lat = -MyPoint.Lat
+                MyPoint.Lon = ConvertLongLatToDouble(Val(Words(LatAt + 2)))
+                If Words(LatAt + 3) = "W" Then MyPoint.Lon = -MyPoint.Lon
+            End If
+        Next
+    End Sub
+
     Private Sub BtnReload_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnReload.Click
         Rem So here we read the current rounds data back into a course
         Dim MyPath As String = AppPath + "rounds\"
@@ -310,7 +340,16 @@ Partial Public Class FrmMain
         mysw.Close()
     End Sub
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        AppPath = My.Application.Info.DirectoryPath & "\"
+        ' The layout was drawn at 96 DPI.
+        Using g As Graphics = CreateGraphics()
+            ScreenXRatio = g.DpiX / 96
+            ScreenYRatio = g.DpiY / 96
+        End Using
+        SerialNo = GetDeviceID()
+        version = 200
+        StillRunning = True
         PanelStart.Bounds = Screen.PrimaryScreen.Bounds
         ' Make this full servern
         If (PanelStart.Height > PBStart.Height) Then PBStart.Height = PanelStart.Height
@@ -374,7 +413,7 @@ Partial Public Class FrmMain
         BackImage = New Bitmap(PictureBox1.Width, PictureBox1.Height)
         Dim backg As Graphics = Graphics.FromImage(BackImage)
         ' The background picture is stretched once to the map size and reused as the drawing base.
-        backg.DrawImage(PBBack.Image, New Rectangle(0, 0, BackImage.Width, BackImage.Height), New Rectangle(0, 0, PBBack.Image.Width, PBBack.Image.Height), GraphicsUnit.Display)
+        backg.DrawImage(PBBack.Image, New Rectangle(0, 0, BackImage.Width, BackImage.Height), New Rectangle(0, 0, PBBack.Image.Width, PBBack.Image.Height), GraphicsUnit.Pixel)
         backg.Dispose()
 
         PictureBox1.Image = BackImage

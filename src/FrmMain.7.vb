@@ -3,7 +3,7 @@ Partial Public Class FrmMain
 
 
 
-    Private Sub Course_Select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelectCourseCancel.Click, BtnSelectCourse.Click, StartTimer.Tick, BtnDownload.Click, BtnDownloadOK.Click, BtnDownloadCancel.Click, BtnLogin.Click, BtnLogin2.Click
+    Private Sub Course_Select(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnSelectCourseCancel.Click, BtnSelectCourse.Click, StartTimer.Tick, BtnDownload.Click, BtnDownloadOK.Click, BtnDownloadCancel.Click, BtnLogin.Click, BtnLogin2.Click, MenuItem1.Click
         Dim CourseName As String, URL As String
         PanelStart.Hide()
         StartTimer.Enabled = False
@@ -16,7 +16,7 @@ Partial Public Class FrmMain
             Close()
         End If
 
-        If sender Is BtnSelectCourse And LVCourses.SelectedIndices.Count = 1 Then
+        If (sender Is BtnSelectCourse Or sender Is MenuItem1) And LVCourses.SelectedIndices.Count = 1 Then
             BtnDownload.Hide()
             RbtMark.Enabled = False
             RbtNoMark.Enabled = False
@@ -103,6 +103,7 @@ Partial Public Class FrmMain
         Dim str As System.IO.StreamReader
         Dim line As String
         Dim A() As String
+        ReDim Holes(18), Greens(18)
         For i = 0 To 18
             Greens(i).PointCount = 0
             ReDim Holes(i).Paths(0)

@@ -284,7 +284,7 @@ Partial Public Class FrmMain
     Public Sub DrawOnScreenYardage(ByVal g As Graphics, ByVal p As Point, ByVal dist As Double, ByVal col As Color, ByVal sizeIndex As Double, ByVal Offsetx As Integer, ByVal OffsetY As Integer)
         ' Sizes of 3 or less draw nothing. The font is divided by ScreenYRatio to offset the
         ' screen scaling.
-        If sizeIndex > 3 Then g.DrawString(DistStr(dist, False), New Font("Tahoma", sizeIndex / ScreenYRatio, FontStyle.Bold), New SolidBrush(col), p.X + Offsetx, p.Y + OffsetY)
+        If sizeIndex > 3 Then g.DrawString(DistStr(dist, False), New Font("Tahoma", CSng(sizeIndex / ScreenYRatio), FontStyle.Bold), New SolidBrush(col), p.X + Offsetx, p.Y + OffsetY)
     End Sub
 
     Public Sub DrawYards(ByVal Angle As Double)

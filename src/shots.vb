@@ -8,6 +8,42 @@ Module shots
     ''' Set while panels slide, so a tap handled during DoEvents cannot start a second slide.
     ''' </summary>
     Public IsMoving As Boolean = False
+
+    ''' <summary>
+    ''' Numbered as GetLieStr numbers lies.
+    ''' </summary>
+    Public Enum LieType
+        Fairway = 2
+        Green = 7
+    End Enum
+
+    Sub CreateShotPanels()
+        For i As Integer = 1 To 12
+            ShotPanels(i) = New shotpanel
+            With ShotPanels(i)
+                .Outerpanel = New Panel
+                .Outerpanel.BackColor = Color.Black
+                .Outerpanel.Size = New Size(CInt(180 * frmmain.ScreenXRatio), CInt(20 * frmmain.ScreenYRatio))
+                .innerpanel = New Panel
+                .innerpanel.BackColor = Color.PaleTurquoise
+                .innerpanel.Bounds = New Rectangle(1, 1, .Outerpanel.Width - 2, .Outerpanel.Height - 2)
+                .shotlabel = New Label
+                .shotlabel.Dock = DockStyle.Fill
+                .clublabel = New Label
+                .clublabel.Dock = DockStyle.Right
+                .clublabel.AutoSize = True
+                .innerpanel.Controls.Add(.shotlabel)
+                .innerpanel.Controls.Add(.clublabel)
+                .Outerpanel.Controls.Add(.innerpanel)
+                For Each Part As Control In New Control() {.Outerpanel, .innerpanel, .shotlabel, .clublabel}
+                    AddHandler Part.Click, AddressOf ShotPanels(i).Panel3_Click
+                Next
+                frmmain.Controls.Add(.Outerpanel)
+                .Outerpanel.BringToFront()
+                .SetIndex(i)
+            End With
+        Next
+    End Sub
    
     ''' <summary>
     ''' Lies are numbered 1 to 7; any other value shows as "?".
