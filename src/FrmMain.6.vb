@@ -350,6 +350,8 @@ Partial Public Class FrmMain
         SerialNo = GetDeviceID()
         version = 200
         StillRunning = True
+        ' Full screen, as the handset shows it (Mono does not maximize a window without a window manager).
+        Bounds = Screen.PrimaryScreen.Bounds
         PanelStart.Bounds = Screen.PrimaryScreen.Bounds
         ' Make this full servern
         If (PanelStart.Height > PBStart.Height) Then PBStart.Height = PanelStart.Height

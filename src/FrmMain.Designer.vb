@@ -314,7 +314,7 @@ Partial Class FrmMain
         Me.LblFront.Font = New System.Drawing.Font("Tahoma", 18.0!, System.Drawing.FontStyle.Bold)
         Me.LblFront.Location = New System.Drawing.Point(-40, 44)
         Me.LblFront.Name = "LblFront"
-        Me.LblFront.Size = New System.Drawing.Size(146, 28)
+        Me.LblFront.Size = New System.Drawing.Size(146, 29)
         Me.LblFront.Text = "100"
         Me.LblFront.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
@@ -325,7 +325,7 @@ Partial Class FrmMain
         Me.LblBack.Font = New System.Drawing.Font("Tahoma", 18.0!, System.Drawing.FontStyle.Bold)
         Me.LblBack.Location = New System.Drawing.Point(-40, -4)
         Me.LblBack.Name = "LblBack"
-        Me.LblBack.Size = New System.Drawing.Size(146, 28)
+        Me.LblBack.Size = New System.Drawing.Size(146, 29)
         Me.LblBack.Text = "100"
         Me.LblBack.TextAlign = System.Drawing.ContentAlignment.TopRight
         '
@@ -336,7 +336,7 @@ Partial Class FrmMain
         Me.LblMid.Font = New System.Drawing.Font("Tahoma", 18.0!, System.Drawing.FontStyle.Bold)
         Me.LblMid.Location = New System.Drawing.Point(-40, 20)
         Me.LblMid.Name = "LblMid"
-        Me.LblMid.Size = New System.Drawing.Size(146, 28)
+        Me.LblMid.Size = New System.Drawing.Size(146, 29)
         Me.LblMid.Text = "100"
         Me.LblMid.TextAlign = System.Drawing.ContentAlignment.TopRight
         '

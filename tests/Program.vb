@@ -1,0 +1,38 @@
+''' <summary>
+''' Runs FrmMain the way the program does: the My application's default instance, shown with
+''' its own Load, timers and stand-ins. GPS comes from a COM1 file holding the track's sentences.
+''' </summary>
+Module Program
+    Public ReadOnly BinPath As String = AppDomain.CurrentDomain.BaseDirectory
+    Public ReadOnly Ports As String = Path.Combine(Path.GetTempPath(), "garlelia-test-ports")
+
+    Function Form() As GarleLia.FrmMain
+        Return GarleLia.My.MyProject.Forms.FrmMain
+    End Function
+
+    ''' <summary>Pumps messages until the condition holds; False after the time is up.</summary>
+    Function Pump(ByVal Condition As Func(Of Boolean), Optional ByVal Seconds As Double = 20) As Boolean
+        Dim Until As Date = Date.Now.AddSeconds(Seconds)
+        Do Until Condition()
+            If Date.Now > Until Then Return False
+            Application.DoEvents()
+            Threading.Thread.Sleep(10)
+        Loop
+        Return True
+    End Function
+
+    ''' <summary>Starts a fresh program up to its course list.</summary>
+    Function StartToCourseList() As GarleLia.FrmMain
+        If GarleLia.My.MyProject.Forms.FrmMain IsNot Nothing Then
+            Form.StillRunning = False
+            Form.Dispose()
+        End If
+        Directory.CreateDirectory(Ports)
+        File.Copy(Path.Combine(BinPath, "track.nmea"), Path.Combine(Ports, "COM1"), True)
+        Environment.SetEnvironmentVariable("GARLELIA_PORTS", Ports)
+        Dim f As GarleLia.FrmMain = Form()
+        f.Show()
+        Assert.IsTrue(Pump(Function() f.PanelSelectCourse.Visible AndAlso f.LVCourses.Items.Count > 0), "course list")
+        Return f
+    End Function
+End Module
