@@ -6,6 +6,8 @@ Module Program
     Public ReadOnly BinPath As String = AppDomain.CurrentDomain.BaseDirectory
     Public ReadOnly Ports As String = Path.Combine(Path.GetTempPath(), "garlelia-test-ports")
 
+    Private Started As GarleLia.FrmMain
+
     Function Form() As GarleLia.FrmMain
         Return GarleLia.My.MyProject.Forms.FrmMain
     End Function
@@ -21,16 +23,21 @@ Module Program
         Return True
     End Function
 
+    ''' <summary>Raises the control's Click as a tap on it does.</summary>
+    Sub Tap(ByVal Target As Control)
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(Target, New Object() {EventArgs.Empty})
+        Application.DoEvents()
+    End Sub
+
     ''' <summary>Starts a fresh program up to its course list.</summary>
     Function StartToCourseList() As GarleLia.FrmMain
-        If GarleLia.My.MyProject.Forms.FrmMain IsNot Nothing Then
-            Form.StillRunning = False
-            Form.Dispose()
-        End If
+        ' The program before is ended by its own Exit, which closes the port.
+        If Started IsNot Nothing AndAlso Not Started.IsDisposed Then Tap(Started.BtnExit)
         Directory.CreateDirectory(Ports)
         File.Copy(Path.Combine(BinPath, "track.nmea"), Path.Combine(Ports, "COM1"), True)
         Environment.SetEnvironmentVariable("GARLELIA_PORTS", Ports)
         Dim f As GarleLia.FrmMain = Form()
+        Started = f
         f.Show()
         Assert.IsTrue(Pump(Function() f.PanelSelectCourse.Visible AndAlso f.LVCourses.Items.Count > 0), "course list")
         Return f
