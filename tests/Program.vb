@@ -43,3 +43,14 @@ Module Program
         Return f
     End Function
 End Module
+
+''' <summary>Each run keeps its settings in a registry of its own, away from the program's.</summary>
+<SetUpFixture>
+Public Class FreshRegistry
+    <OneTimeSetUp>
+    Public Sub UseOwnRegistry()
+        Dim Folder As String = Path.Combine(Path.GetTempPath(), "garlelia-test-registry")
+        If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
+        Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Folder)
+    End Sub
+End Class
