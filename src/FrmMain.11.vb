@@ -203,7 +203,7 @@ Partial Public Class FrmMain
         If DoBox Then DoFlyOver()
         WriteMarks()
     End Sub
-    Private Sub MarkBtns(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMark.Click, LBMarkClubs.SelectedIndexChanged, BtnMarkOK.Click, BtnMarkBack.Click, PanelScoreInner.Click, BtnEndHoleCancel.Click, BtnMark2.Click
+    Private Sub MarkBtns(ByVal sender As Object, ByVal e As System.EventArgs) Handles BtnMark.Click, LBMarkClubs.SelectedIndexChanged, BtnMarkOK.Click, BtnMarkBack.Click, PanelScoreInner.Click, BtnEndHoleCancel.Click, BtnMark2.Click, LblScoreClub.Click, LblScoreDist.Click
         If sender Is BtnMark Or sender Is BtnMark2 Then
             If BtnMark.Text = "Next Hole" Or BtnMark.Text = "Finished" Then
                 SlideMenuPanel(True, PanelEndHole, False)
@@ -261,7 +261,7 @@ Partial Public Class FrmMain
             End If
 
         End If
-        If sender Is PanelScoreInner Then
+        If sender Is PanelScoreInner Or sender Is LblScoreClub Or sender Is LblScoreDist Then
             PanelScore.Hide()
             ShowScorePanels()
         End If

@@ -1727,7 +1727,7 @@ Partial Class FrmMain
         Me.LblHiVisBack.ForeColor = System.Drawing.Color.White
         Me.LblHiVisBack.Location = New System.Drawing.Point(84, 3)
         Me.LblHiVisBack.Name = "LblHiVisBack"
-        Me.LblHiVisBack.Size = New System.Drawing.Size(236, 71)
+        Me.LblHiVisBack.Size = New System.Drawing.Size(236, 76)
         Me.LblHiVisBack.Text = "000"
         '
         'Label59
@@ -1746,7 +1746,7 @@ Partial Class FrmMain
         Me.LblHiVisMid.ForeColor = System.Drawing.Color.White
         Me.LblHiVisMid.Location = New System.Drawing.Point(84, 65)
         Me.LblHiVisMid.Name = "LblHiVisMid"
-        Me.LblHiVisMid.Size = New System.Drawing.Size(236, 71)
+        Me.LblHiVisMid.Size = New System.Drawing.Size(236, 76)
         Me.LblHiVisMid.Text = "000"
         '
         'LblHiVisFront
@@ -1755,7 +1755,7 @@ Partial Class FrmMain
         Me.LblHiVisFront.ForeColor = System.Drawing.Color.White
         Me.LblHiVisFront.Location = New System.Drawing.Point(84, 131)
         Me.LblHiVisFront.Name = "LblHiVisFront"
-        Me.LblHiVisFront.Size = New System.Drawing.Size(236, 71)
+        Me.LblHiVisFront.Size = New System.Drawing.Size(236, 76)
         Me.LblHiVisFront.Text = "000"
         '
         'PanelEndHole

@@ -5,7 +5,7 @@ Partial Public Class FrmMain
     Handles MenDelCourse.Click, BtnRight.Click, BtnMenu.Click, _
     BtnLock.Click, BtnLeft.Click, BtnMenuOK.Click, BtnExit.Click, BtnClubsOK.Click, _
     BtnClubs.Click, DistPanel.Click, BtnHiVizBack.Click, BtnRight2.Click, BtnLeft2.Click, _
-    BtnMenu2.Click, CHBDemo.CheckStateChanged
+    BtnMenu2.Click, CHBDemo.CheckStateChanged, LblFront.Click, LblMid.Click, LblBack.Click
 
         If sender Is BtnLock Then LockScreen()
 
@@ -82,7 +82,8 @@ Partial Public Class FrmMain
         If sender Is CHBDemo And CHBDemo.Checked Then GetNextDemoPos()
 
         If sender Is BtnHiVizBack Then SlideMenuPanel(False, PanelHiVis)
-        If sender Is DistPanel Then SlideMenuPanel(True, PanelHiVis)
+        ' Under Mono the distance labels take the taps that fell through to DistPanel on the handset.
+        If sender Is DistPanel Or sender Is LblFront Or sender Is LblMid Or sender Is LblBack Then SlideMenuPanel(True, PanelHiVis)
 
         If sender Is BtnExit Then
             Try

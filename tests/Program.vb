@@ -29,6 +29,24 @@ Module Program
         Application.DoEvents()
     End Sub
 
+    ''' <summary>Answers the next message box with Result; returns a function giving its caption.</summary>
+    Function Answer(ByVal Result As DialogResult) As Func(Of String)
+        Dim Caption As String = Nothing
+        Dim Watch As New Timer With {.Interval = 100}
+        AddHandler Watch.Tick, Sub()
+                                   For Each Open As Form In Application.OpenForms
+                                       If Open.Modal Then
+                                           Caption = Open.Text
+                                           Open.DialogResult = Result
+                                           Watch.Dispose()
+                                           Exit For
+                                       End If
+                                   Next
+                               End Sub
+        Watch.Start()
+        Return Function() Caption
+    End Function
+
     ''' <summary>Starts a fresh program up to its course list.</summary>
     Function StartToCourseList() As GarleLia.FrmMain
         ' The program before is ended by its own Exit, which closes the port.
