@@ -51,9 +51,6 @@ Module Program
     Function StartToCourseList() As GarleLia.FrmMain
         ' The program before is ended by its own Exit, which closes the port.
         If Started IsNot Nothing AndAlso Not Started.IsDisposed Then Tap(Started.BtnExit)
-        Directory.CreateDirectory(Ports)
-        File.Copy(Path.Combine(BinPath, "track.nmea"), Path.Combine(Ports, "COM1"), True)
-        Environment.SetEnvironmentVariable("GARLELIA_PORTS", Ports)
         Dim f As GarleLia.FrmMain = Form()
         Started = f
         f.Show()
@@ -62,7 +59,7 @@ Module Program
     End Function
 End Module
 
-''' <summary>Each run keeps its settings in a registry of its own, away from the program's.</summary>
+''' <summary>Each run keeps its settings in a registry of its own, away from the program's, and has its GPS on COM1.</summary>
 <SetUpFixture>
 Public Class FreshRegistry
     <OneTimeSetUp>
@@ -70,5 +67,9 @@ Public Class FreshRegistry
         Dim Folder As String = Path.Combine(Path.GetTempPath(), "garlelia-test-registry")
         If Directory.Exists(Folder) Then Directory.Delete(Folder, True)
         Environment.SetEnvironmentVariable("MONO_REGISTRY_PATH", Folder)
+        ' COM1 holds the track's sentences; each opening of the port reads them from the start.
+        Directory.CreateDirectory(Ports)
+        File.Copy(Path.Combine(BinPath, "track.nmea"), Path.Combine(Ports, "COM1"), True)
+        Environment.SetEnvironmentVariable("GARLELIA_PORTS", Ports)
     End Sub
 End Class
