@@ -225,6 +225,8 @@ Partial Public Class FrmMain
 
         End Select
         g.Dispose()
+        ' The card may have been painted half drawn during DoEvents above.
+        ScoreCard.Invalidate()
         ScoreCard.Show()
         ' The analysis runs after every redraw, whichever view was requested.
         DoAnalysis()
