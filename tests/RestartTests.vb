@@ -61,6 +61,22 @@ Public Class RestartTests
     End Sub
 
     <Test>
+    Public Sub CourseListMenuSelectsAndDeletes()
+        If Directory.Exists(Rounds) Then Directory.Delete(Rounds, True)
+        Dim f As GarleLia.FrmMain = StartToCourseList()
+        f.MenuItem1.PerformClick()
+        Assert.IsTrue(f.LoadedCourse)
+        Assert.AreEqual("St Andrews Links", f.LblCourse.Text)
+        f = StartToCourseList()
+        Dim Course As String = Path.Combine(BinPath, "courses", "st_andrews_links.dat")
+        Answer(DialogResult.Yes)
+        f.MenDelCourse.PerformClick()
+        Assert.IsFalse(File.Exists(Course))
+        Assert.AreEqual(0, f.LVCourses.Items.Count)
+        File.Copy(Path.Combine(BinPath, "..", "..", "..", "..", "stubs", "courses", "st_andrews_links.dat"), Course)
+    End Sub
+
+    <Test>
     Public Sub LockSendsTheKeyAndExitClosesEverything()
         Dim f As GarleLia.FrmMain = StartCourse()
         Dim Log As String = Path.Combine(BinPath, "stderr.log")
