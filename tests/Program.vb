@@ -4,6 +4,7 @@
 ''' </summary>
 Module Program
     Public ReadOnly BinPath As String = AppDomain.CurrentDomain.BaseDirectory
+    Public ReadOnly StubsPath As String = Path.GetFullPath(Path.Combine(BinPath, "..", "..", "..", "..", "stubs"))
     Public ReadOnly Ports As String = Path.Combine(Path.GetTempPath(), "garlelia-test-ports")
 
     Private Started As GarleLia.FrmMain

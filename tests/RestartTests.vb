@@ -73,7 +73,7 @@ Public Class RestartTests
         f.MenDelCourse.PerformClick()
         Assert.IsFalse(File.Exists(Course))
         Assert.AreEqual(0, f.LVCourses.Items.Count)
-        File.Copy(Path.Combine(BinPath, "..", "..", "..", "..", "stubs", "courses", "st_andrews_links.dat"), Course)
+        File.Copy(Path.Combine(StubsPath, "courses", "st_andrews_links.dat"), Course)
     End Sub
 
     <Test>

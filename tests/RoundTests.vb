@@ -20,6 +20,12 @@ Public Class RoundTests
         Tap(f.BtnMarkOK)
     End Sub
 
+    ''' <summary>The middle of hole 1's score cell on the portrait card.</summary>
+    Private Function HoleOneScoreCell() As Drawing.Point
+        Dim CellWidth As Double = (f.ScoreCard.Width - 10) / 8, CellHeight As Double = (f.ScoreCard.Height - 10) / 12
+        Return New Drawing.Point(CInt(5 + 3.5 * CellWidth), CInt(5 + 1.5 * CellHeight))
+    End Function
+
     <Test, Order(1)>
     Public Sub HoleViewShowsDistancesAndFliesOver()
         Dim Front As Double = Val(f.LblHiVisFront.Text), Back As Double = Val(f.LblHiVisBack.Text)
@@ -69,8 +75,7 @@ Public Class RoundTests
         Assert.AreEqual(4, f.Holes(1).Score)
         Assert.IsTrue(f.PanelScoreCard.Visible)
         ' A par is coloured pale turquoise in the hole's score cell.
-        Dim CellWidth As Double = (f.ScoreCard.Width - 10) / 8, CellHeight As Double = (f.ScoreCard.Height - 10) / 12
-        Dim Cell As New Drawing.Point(CInt(5 + 3.5 * CellWidth), CInt(5 + 1.5 * CellHeight))
+        Dim Cell As Drawing.Point = HoleOneScoreCell()
         Assert.AreEqual(Drawing.Color.PaleTurquoise.ToArgb(), CType(f.ScoreCard.Image, Drawing.Bitmap).GetPixel(Cell.X + 4, Cell.Y + 4).ToArgb())
         Assert.AreEqual("Hole 2", f.BtnScoreCardOK.Text)
         Tap(f.BtnScoreCardOK)
@@ -80,12 +85,12 @@ Public Class RoundTests
     <Test, Order(4)>
     Public Sub ScorecardFixesAScoreAndShowsStats()
         Tap(f.BtnScorecard)
-        Dim CellWidth As Double = (f.ScoreCard.Width - 10) / 8, CellHeight As Double = (f.ScoreCard.Height - 10) / 12
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ScoreCard, New Object() {New MouseEventArgs(MouseButtons.Left, 1, CInt(5 + 3.5 * CellWidth), CInt(5 + 1.5 * CellHeight), 0)})
+        Dim Cell As Drawing.Point = HoleOneScoreCell()
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ScoreCard, New Object() {New MouseEventArgs(MouseButtons.Left, 1, Cell.X, Cell.Y, 0)})
         Assert.IsTrue(f.CBXScoreFix.Visible)
         f.CBXScoreFix.SelectedIndex = 5
         Assert.AreEqual(5, f.Holes(1).Score)
-        Assert.AreEqual(Drawing.Color.LightSalmon.ToArgb(), CType(f.ScoreCard.Image, Drawing.Bitmap).GetPixel(CInt(9 + 3.5 * CellWidth), CInt(9 + 1.5 * CellHeight)).ToArgb())
+        Assert.AreEqual(Drawing.Color.LightSalmon.ToArgb(), CType(f.ScoreCard.Image, Drawing.Bitmap).GetPixel(Cell.X + 4, Cell.Y + 4).ToArgb())
         Tap(f.BtnStats)
         Assert.IsTrue(f.PanelStats.Visible)
         Assert.AreEqual("0/1 (0%)", f.LblStatFairways.Text)
@@ -109,7 +114,7 @@ Public Class RoundTests
         Dim Log As String = Path.Combine(BinPath, "browser.log")
         File.Delete(Log)
         Environment.SetEnvironmentVariable("GARLELIA_BROWSER_LOG", Log)
-        Environment.SetEnvironmentVariable("PATH", Path.GetFullPath(Path.Combine(BinPath, "..", "..", "..", "..", "stubs", "web")) & ":" & Environment.GetEnvironmentVariable("PATH"))
+        Environment.SetEnvironmentVariable("PATH", Path.Combine(StubsPath, "web") & ":" & Environment.GetEnvironmentVariable("PATH"))
         Tap(f.BtnRight)
         Assert.AreEqual(3, f.CurrentHole)
         StringAssert.StartsWith("3: ", f.LblHole.Text)

@@ -10,7 +10,7 @@ Public Class WebTests
         Free.Start()
         Dim Port As Integer = CType(Free.LocalEndpoint, Net.IPEndPoint).Port
         Free.Stop()
-        Service = Process.Start(New ProcessStartInfo("mono", "WebStandIn.exe " & Port & " " & Path.Combine(BinPath, "..", "..", "..", "..", "stubs")) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Service = Process.Start(New ProcessStartInfo("mono", "WebStandIn.exe " & Port & " " & StubsPath) With {.UseShellExecute = False, .RedirectStandardOutput = True})
         Service.StandardOutput.ReadLine()
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & Port & "/")
         f = StartToCourseList()
@@ -34,7 +34,7 @@ Public Class WebTests
         Dim Course As String = Path.Combine(BinPath, "courses", "st_andrews_links.dat")
         File.Delete(Course)
         Tap(f.BtnDownloadOK)
-        Assert.AreEqual(File.ReadAllText(Path.Combine(BinPath, "..", "..", "..", "..", "stubs", "courses", "st_andrews_links.dat")), File.ReadAllText(Course))
+        Assert.AreEqual(File.ReadAllText(Path.Combine(StubsPath, "courses", "st_andrews_links.dat")), File.ReadAllText(Course))
         Assert.AreEqual("St Andrews Links", f.LVCourses.Items(0).Text)
     End Sub
 

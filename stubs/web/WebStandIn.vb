@@ -46,7 +46,7 @@ Module WebStandIn
         Next
         Dim Status As Integer = 200
         Dim Body() As Byte = Nothing
-        Select Case Address.Host.ToLowerInvariant() & Address.AbsolutePath
+        Select Case Address.Host & Address.AbsolutePath
             Case "www.golfcourses.example/files.php"
                 If Not Query.ContainsKey("l") OrElse Not Query.ContainsKey("p") OrElse Query("l") = "" OrElse Query("p") = "" Then
                     Status = 403
@@ -65,7 +65,7 @@ Module WebStandIn
                 Body = Encoding.ASCII.GetBytes("<Res>INVALID</Res>")
             Case Else
                 Dim Course As String = Path.Combine(Stubs, "courses", Path.GetFileName(Address.AbsolutePath))
-                If Address.Host.ToLowerInvariant() = "www.golfcourses.example" AndAlso Address.AbsolutePath.StartsWith("/kml/") AndAlso File.Exists(Course) Then
+                If Address.Host = "www.golfcourses.example" AndAlso Address.AbsolutePath.StartsWith("/kml/") AndAlso File.Exists(Course) Then
                     Body = File.ReadAllBytes(Course)
                 Else
                     Status = 404
