@@ -43,6 +43,7 @@ Partial Public Class FrmMain
             Temp = "Mtrs"
         End If
 
+        If ScoreCard.Image IsNot Nothing Then ScoreCard.Image.Dispose()
         ScoreCard.Image = New Bitmap(ScoreCard.Width, ScoreCard.Height)
         Dim g As Graphics = System.Drawing.Graphics.FromImage(ScoreCard.Image)
         g.Clear(ScoreCard.BackColor)
@@ -114,9 +115,9 @@ Partial Public Class FrmMain
                 ' separators.
                 RedPen = New Pen(Color.Black, ScreenXRatio + 1)
                 g.DrawRectangle(RedPen, Inset, Inset, ScoreCard.Width - Inset * 2, Rows * CellHeight)
-                ' The stats panel is sized over the card area so that, when it is visible, it
+                ' The stats panel is sized inside the card's border so that, when it is visible, it
                 ' covers the scorecard.
-                PanelStats.Bounds = New Rectangle(Inset + RedPen.Width, Inset + RedPen.Width, ScoreCard.Width - Inset * 2, Rows * CellHeight)
+                PanelStats.Bounds = New Rectangle(Inset + RedPen.Width, Inset + RedPen.Width, ScoreCard.Width - Inset * 2 - RedPen.Width * 2, Rows * CellHeight - RedPen.Width * 2)
 
                 ' Grid lines are drawn after the text and the fills so they stay on top of the
                 ' coloured score cells.

@@ -102,7 +102,10 @@ Partial Public Class FrmMain
             YInt = (ScoreCard.Width - i * 2) / 8
             x = 1 + Math.Floor((e.Y - (i + Xint)) / Xint)
 
-            If e.X > i + 3 * YInt And e.X < i + 4 * YInt Then
+            ' Only the nine hole rows hold scores; the header and totals rows open nothing.
+            If x < 1 Or x > 9 Then
+                x = -1
+            ElseIf e.X > i + 3 * YInt And e.X < i + 4 * YInt Then
                 x = x + 0
             ElseIf e.X > i + 7 * YInt And e.X < i + 8 * YInt Then
                 x = x + 9

@@ -7,11 +7,13 @@ Partial Public Class FrmMain
 #Region " SHARED METHODS "
 
     ''' <summary>
-    ''' DefVal is returned when the value is absent from the GarleLia key.
+    ''' DefVal is returned when the value, or the GarleLia key itself, is absent.
     ''' </summary>
     Public Function GetRegVal(ByVal keyname As String, ByVal DefVal As String) As String
         Dim rval As String
         rval = Registry.GetValue("HKEY_LOCAL_MACHINE\Software\GarleLia", keyname, DefVal)
+        ' GetValue gives Nothing, not DefVal, while the key has not been made yet.
+        If rval Is Nothing Then rval = DefVal
         Return rval
     End Function
 
@@ -35,8 +37,9 @@ Partial Public Class FrmMain
     End Function
 
     Public Sub SetRegVal(ByVal keyname As String, ByVal val As String)
-        Dim regKey As Microsoft.Win32.RegistryKey
-        regKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
+        Dim regKey, SoftwareKey As Microsoft.Win32.RegistryKey
+        SoftwareKey = Registry.LocalMachine.OpenSubKey("SOFTWARE", True)
+        regKey = SoftwareKey
         Try
             regKey = regKey.CreateSubKey("GarleLia")
             ' An empty value removes the setting instead of storing an empty string; a missing
@@ -48,9 +51,10 @@ Partial Public Class FrmMain
             End If
         Catch ex As Exception
         End Try
-        ' Runs even when the write failed, so the key is always flushed and closed.
+        ' Runs even when the write failed, so the keys are always flushed and closed.
         regKey.Flush()
         regKey.Close()
+        SoftwareKey.Close()
     End Sub
 
     Public Function ConvertLongLatToDouble(ByVal LongLat As Double) As Double

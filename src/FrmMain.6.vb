@@ -214,6 +214,7 @@ Partial Public Class FrmMain
             mysr = File.OpenText(MyPath + DateTime.Today.ToString("yyMMdd") + ".glf")
             Dim aline As String
             Dim myvals As String()
+            Try
             While Not mysr.EndOfStream
                 aline = mysr.ReadLine()
                 ' Lines with no comma, or a comma in the first position, are skipped.
@@ -259,7 +260,10 @@ Partial Public Class FrmMain
                     End If
                 End If
             End While
-            mysr.Close()
+            Finally
+                ' A malformed line must not leave today's file locked.
+                mysr.Close()
+            End Try
         End If
         ' For a new round, today's file is renamed to the first free yyMMdd_N.glf, counting from
         ' N=0. The next WriteMarks then starts a fresh file.
@@ -292,6 +296,7 @@ Partial Public Class FrmMain
         Dim i As Int32, HoleNo As Short, Mark As Short
         ' False overwrites today's file, so every save rewrites the whole round.
         Dim mysw As New StreamWriter(MyPath + DateTime.Today.ToString("yyMMdd") + ".glf", False)
+        Try
         'Write out score data
         Dim scores As Short, strokes As Short, relpar As Short, clubstatus As String = ""
         scores = 0
@@ -337,7 +342,10 @@ Partial Public Class FrmMain
                 mysw.WriteLine("9," + HoleNo.ToString + "," + Mark.ToString + "," + Holes(HoleNo).Marks(Mark).Point.Lat.ToString("0.000000") + "," + Holes(HoleNo).Marks(Mark).Point.Lon.ToString("0.000000") + "," + Holes(HoleNo).Marks(Mark).Club.ToString + "," + Holes(HoleNo).Marks(Mark).Lie.ToString + "," + MarkDist.ToString("0"))
             Next
         Next
-        mysw.Close()
+        Finally
+            ' A failed write still closes the file, so the next save can open it.
+            mysw.Close()
+        End Try
     End Sub
 
     Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
@@ -505,12 +513,13 @@ Partial Public Class FrmMain
         BtnDownloadOK.Hide()
         Application.DoEvents()
         PBDownload.Value = 0
+        Dim resp As System.Net.HttpWebResponse = Nothing, sw As System.IO.StreamWriter = Nothing
         Try
             Dim req As System.Net.HttpWebRequest = System.Net.WebRequest.Create(downloadUrl)
             req.KeepAlive = False
             req.Timeout = 25000
             ' Send the request and capture the response stream
-            Dim resp As System.Net.HttpWebResponse = req.GetResponse
+            resp = req.GetResponse
             Dim sr As New System.IO.StreamReader(resp.GetResponseStream)
             ' A missing length header converts to 0, which gives the progress bar a maximum of 0.
             Dim filesize As Integer = CInt(resp.Headers("content-length"))
@@ -520,7 +529,7 @@ Partial Public Class FrmMain
                 System.IO.File.Delete(localfile)
             End If
             ' create the local file
-            Dim sw As New System.IO.StreamWriter(localfile)
+            sw = New System.IO.StreamWriter(localfile)
             Dim line As String = sr.ReadLine
             Dim bytecount As Integer = Nothing
             Dim tb As Integer = Nothing
@@ -553,6 +562,13 @@ Partial Public Class FrmMain
             If LVDownloads.Items.Count > 0 Then LVDownloads.Items(0).Selected = True
         Catch ex As Exception
             LblInfo.Text = "Error downloading"
+            ' A file cut off part way is closed and removed, so no half course is listed.
+            If sw IsNot Nothing Then
+                sw.Close()
+                System.IO.File.Delete(localfile)
+            End If
+        Finally
+            If resp IsNot Nothing Then resp.Close()
         End Try
     End Sub
 

@@ -68,7 +68,7 @@ Partial Public Class FrmMain
                 BtnDownloadOK.Show()
                 PanelLogin.Hide()
                 PanelDownloadProgress.Show()
-                Downloadfile(AppPath & "\c_list.dat", "http://www.golfcourses.example/files.php?l=" & LoginName & "&p=" & LoginPW, 0)
+                Downloadfile(AppPath & "\c_list.dat", "http://www.golfcourses.example/files.php?l=" & Uri.EscapeDataString(LoginName) & "&p=" & Uri.EscapeDataString(LoginPW), 0)
             End If
 
 
@@ -110,7 +110,7 @@ Partial Public Class FrmMain
             Holes(i).MarkCount = 0
             Holes(i).HitGreen = False
             Holes(i).HasFairway = False
-            ReDim Holes(CurrentHole).Marks(0)
+            ReDim Holes(i).Marks(0)
         Next
         found3 = False
 

@@ -308,7 +308,7 @@ Partial Public Class FrmMain
                 LblMid.Text = MidDist.ToString("0")
             End If
         End If
-        If BackDist > 1000 Then
+        If FrontDist > 1000 Then
             LblFront.Text = (FrontDist * 0.001).ToString("0") & " km"
         Else
             If IsYards Then

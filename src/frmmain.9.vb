@@ -178,15 +178,16 @@ Partial Public Class FrmMain
         If IO.File.Exists(localfile) Then IO.File.Delete(localfile)
         LblVer2.Text = "Downloading..."
         Application.DoEvents()
+        Dim response As System.Net.HttpWebResponse = Nothing, fs As System.IO.FileStream = Nothing
         Try
             Dim request As System.Net.HttpWebRequest = CType(System.Net.WebRequest.Create(downloadUrl), System.Net.HttpWebRequest)
             request.KeepAlive = False
             request.Timeout = 10000
-            Dim response As System.Net.HttpWebResponse = CType(request.GetResponse(), System.Net.HttpWebResponse)
+            response = CType(request.GetResponse(), System.Net.HttpWebResponse)
             Dim target As System.IO.Stream = response.GetResponseStream()
 
             PBUpdate.Maximum = Math.Max(CInt(response.Headers("content-length")), 1000)
-            Dim fs As New System.IO.FileStream(localfile, System.IO.FileMode.Create)
+            fs = New System.IO.FileStream(localfile, System.IO.FileMode.Create)
             Dim readbytes As Integer
             Dim readbuff(4096) As Byte
             Do
@@ -202,6 +203,10 @@ Partial Public Class FrmMain
 
         Catch ex As Exception
             LblVer2.Text = "Error!"
+        Finally
+            ' A read that fails part way must not leave the file or the connection open.
+            If fs IsNot Nothing Then fs.Close()
+            If response IsNot Nothing Then response.Close()
         End Try
     End Sub
 

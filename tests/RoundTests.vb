@@ -20,11 +20,15 @@ Public Class RoundTests
         Tap(f.BtnMarkOK)
     End Sub
 
-    ''' <summary>The middle of hole 1's score cell on the portrait card.</summary>
-    Private Function HoleOneScoreCell() As Drawing.Point
+    ''' <summary>The middle of a cell on the portrait card; hole 1's score cell unless told.</summary>
+    Private Function HoleOneScoreCell(Optional ByVal Column As Integer = 3, Optional ByVal Row As Integer = 1) As Drawing.Point
         Dim CellWidth As Double = (f.ScoreCard.Width - 10) / 8, CellHeight As Double = (f.ScoreCard.Height - 10) / 12
-        Return New Drawing.Point(CInt(5 + 3.5 * CellWidth), CInt(5 + 1.5 * CellHeight))
+        Return New Drawing.Point(CInt(5 + (Column + 0.5) * CellWidth), CInt(5 + (Row + 0.5) * CellHeight))
     End Function
+
+    Private Sub PressCard(ByVal Cell As Drawing.Point)
+        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ScoreCard, New Object() {New MouseEventArgs(MouseButtons.Left, 1, Cell.X, Cell.Y, 0)})
+    End Sub
 
     <Test, Order(1)>
     Public Sub HoleViewShowsDistancesAndFliesOver()
@@ -85,8 +89,13 @@ Public Class RoundTests
     <Test, Order(4)>
     Public Sub ScorecardFixesAScoreAndShowsStats()
         Tap(f.BtnScorecard)
+        ' The back nine's header and the front nine's totals hold no hole's score.
+        PressCard(HoleOneScoreCell(7, 0))
+        Assert.IsFalse(f.CBXScoreFix.Visible)
+        PressCard(HoleOneScoreCell(3, 10))
+        Assert.IsFalse(f.CBXScoreFix.Visible)
         Dim Cell As Drawing.Point = HoleOneScoreCell()
-        GetType(Control).GetMethod("OnMouseDown", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(f.ScoreCard, New Object() {New MouseEventArgs(MouseButtons.Left, 1, Cell.X, Cell.Y, 0)})
+        PressCard(Cell)
         Assert.IsTrue(f.CBXScoreFix.Visible)
         f.CBXScoreFix.SelectedIndex = 5
         Assert.AreEqual(5, f.Holes(1).Score)

@@ -42,5 +42,13 @@ Public Class StartTests
         Dim GreenLine() As String = File.ReadAllLines(Path.Combine(BinPath, "courses", "st_andrews_links.dat")).Where(Function(l) l.StartsWith("1h|A|")).Last().Split("|"c)
         Assert.AreEqual(Val(GreenLine(4)), f.Greens(1).MidPoint.Lat, 0.00001)
         Assert.AreEqual(Val(GreenLine(5)), f.Greens(1).MidPoint.Lon, 0.00001)
+        ' A course of hole 1 alone, loaded next, keeps nothing of the holes before.
+        Dim OneHole As String = Path.Combine(BinPath, "one_hole.dat")
+        File.WriteAllLines(OneHole, File.ReadAllLines(Path.Combine(BinPath, "courses", "st_andrews_links.dat")).Where(Function(l) l.Split("|"c).Length > 1 AndAlso l.Split("|"c)(1) = "A"))
+        f.LoadCourseFile(OneHole)
+        Assert.AreEqual(4, f.Holes(1).Par)
+        Assert.AreEqual(0, f.Holes(2).Par)
+        Assert.AreEqual(0, f.Holes(2).Tee.Lat)
+        Assert.AreEqual(0, f.Greens(2).PointCount)
     End Sub
 End Class
