@@ -212,18 +212,21 @@ Partial Public Class FrmMain
 
     Function GetHttpStr(ByVal downloadUrl As String) As String
         Dim s As String = ""
+        Dim response As System.Net.HttpWebResponse = Nothing
         Try
             Dim request As System.Net.HttpWebRequest = CType(System.Net.WebRequest.Create(downloadUrl), System.Net.HttpWebRequest)
             request.KeepAlive = False
             request.Timeout = 15000
 
-            Dim response As System.Net.HttpWebResponse = CType(request.GetResponse(), System.Net.HttpWebResponse)
+            response = CType(request.GetResponse(), System.Net.HttpWebResponse)
             Dim streamReader As New System.IO.StreamReader(response.GetResponseStream)
             s = streamReader.ReadToEnd()
             streamReader.Close()
             BtnUpdate.Enabled = True
         Catch ex As Exception
             s = "Error"
+        Finally
+            If response IsNot Nothing Then response.Close()
         End Try
 
         Return s
