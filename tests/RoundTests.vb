@@ -21,7 +21,7 @@ Public Class RoundTests
     End Sub
 
     ''' <summary>The middle of a cell on the portrait card; hole 1's score cell unless told.</summary>
-    Private Function HoleOneScoreCell(Optional ByVal Column As Integer = 3, Optional ByVal Row As Integer = 1) As Drawing.Point
+    Private Function CardCell(Optional ByVal Column As Integer = 3, Optional ByVal Row As Integer = 1) As Drawing.Point
         Dim CellWidth As Double = (f.ScoreCard.Width - 10) / 8, CellHeight As Double = (f.ScoreCard.Height - 10) / 12
         Return New Drawing.Point(CInt(5 + (Column + 0.5) * CellWidth), CInt(5 + (Row + 0.5) * CellHeight))
     End Function
@@ -79,7 +79,7 @@ Public Class RoundTests
         Assert.AreEqual(4, f.Holes(1).Score)
         Assert.IsTrue(f.PanelScoreCard.Visible)
         ' A par is coloured pale turquoise in the hole's score cell.
-        Dim Cell As Drawing.Point = HoleOneScoreCell()
+        Dim Cell As Drawing.Point = CardCell()
         Assert.AreEqual(Drawing.Color.PaleTurquoise.ToArgb(), CType(f.ScoreCard.Image, Drawing.Bitmap).GetPixel(Cell.X + 4, Cell.Y + 4).ToArgb())
         Assert.AreEqual("Hole 2", f.BtnScoreCardOK.Text)
         Tap(f.BtnScoreCardOK)
@@ -90,11 +90,11 @@ Public Class RoundTests
     Public Sub ScorecardFixesAScoreAndShowsStats()
         Tap(f.BtnScorecard)
         ' The back nine's header and the front nine's totals hold no hole's score.
-        PressCard(HoleOneScoreCell(7, 0))
+        PressCard(CardCell(7, 0))
         Assert.IsFalse(f.CBXScoreFix.Visible)
-        PressCard(HoleOneScoreCell(3, 10))
+        PressCard(CardCell(3, 10))
         Assert.IsFalse(f.CBXScoreFix.Visible)
-        Dim Cell As Drawing.Point = HoleOneScoreCell()
+        Dim Cell As Drawing.Point = CardCell()
         PressCard(Cell)
         Assert.IsTrue(f.CBXScoreFix.Visible)
         f.CBXScoreFix.SelectedIndex = 5
