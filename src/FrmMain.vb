@@ -14,6 +14,7 @@ Partial Public Class FrmMain
 
 #Region " Windows Form Designer generated code "
 
+    'Required by the Windows Form Designer
     ''' <summary>
     ''' Holds designer-created components such as the timers and image list. Disposing the form
     ''' disposes them too, so they must not be used after the form closes.
