@@ -1,17 +1,5 @@
 Option Explicit On
-
-
-Imports System
-Imports System.Data
 Imports System.IO
-Imports System.Drawing
-Imports System.Threading
-Imports System.IO.Ports
-Imports System.Drawing.Drawing2D
-Imports System.Text
-Imports Microsoft.WindowsCE.Forms
-Imports Microsoft.Win32
-Imports System.Runtime.InteropServices
 
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form

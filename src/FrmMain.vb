@@ -1,13 +1,4 @@
 Option Explicit On
-Imports System
-Imports SerialNET
-Imports System.Runtime.Serialization.Formatters.Binary
-Imports System.Threading
-Imports System.Math
-Imports System.Drawing.Imaging
-Imports System.Runtime.InteropServices
-Imports System.Data.SqlClient
-Imports System.Data.ConstraintException
 <Microsoft.VisualBasic.CompilerServices.DesignerGenerated()> _
 Partial Public Class FrmMain
     Inherits System.Windows.Forms.Form
