@@ -99,7 +99,7 @@ Partial Public Class FrmMain
 
     Sub LoadCourseFile(ByVal FName As String)
         Dim i As Short
-        Dim found3 As Boolean
+        Dim GreensAnalysed As Boolean
         Dim str As System.IO.StreamReader
         Dim line As String
         Dim A() As String
@@ -112,7 +112,7 @@ Partial Public Class FrmMain
             Holes(i).HasFairway = False
             ReDim Holes(i).Marks(0)
         Next
-        found3 = False
+        GreensAnalysed = False
 
         str = System.IO.File.OpenText(FName)
         i = 0
@@ -136,7 +136,7 @@ Partial Public Class FrmMain
             line = str.ReadLine()
             A = line.Split("|"c)
             If A.Length > 2 Then
-                If A(0) >= "3" And found3 = False Then found3 = AnalyseGreens()
+                If A(0) >= "3" And GreensAnalysed = False Then GreensAnalysed = AnalyseGreens()
                 If A(0) = "1h" Then AddHolePoint(A(1), A(2), Val(A(4)), Val(A(5))) ' Hole number, Par, Distance
 
                 If A(0) = "2g" Then AddGreenPoint(A(1), Val(A(4)), Val(A(5)))
@@ -260,16 +260,16 @@ Partial Public Class FrmMain
                         Holes(hole).Paths(PN).ClosestIndex = Holes(hole).Paths(PN).PointCount
                     End If
                     If PType = 7 Then
-                        Dim FF As Double
+                        Dim DistFromMid As Double
 
                         d = Kms(Holes(hole).Tee.Lon, Holes(hole).Tee.Lat, Lon, Lat)
                         If RefNo = 1 Or d > Holes(hole).Paths(PN).MaxFWDist Then
                             Holes(hole).Paths(PN).MaxFWDist = d
                             Holes(hole).Paths(PN).MaxFWPoint = Holes(hole).Paths(PN).PointCount
                         End If
-                        FF = Kms(Holes(hole).Mid.Lon, Holes(hole).Mid.Lat, Lon, Lat)
-                        If RefNo = 1 Or FF > Holes(hole).Paths(PN).MinFWDist Then
-                            Holes(hole).Paths(PN).MinFWDist = FF
+                        DistFromMid = Kms(Holes(hole).Mid.Lon, Holes(hole).Mid.Lat, Lon, Lat)
+                        If RefNo = 1 Or DistFromMid > Holes(hole).Paths(PN).MinFWDist Then
+                            Holes(hole).Paths(PN).MinFWDist = DistFromMid
                             Holes(hole).Paths(PN).MinFWPoint = Holes(hole).Paths(PN).PointCount
                         End If
 

@@ -349,7 +349,7 @@ Partial Public Class FrmMain
         ' Full screen, as the handset shows it (Mono does not maximize a window without a window manager).
         Bounds = Screen.PrimaryScreen.Bounds
         PanelStart.Bounds = Screen.PrimaryScreen.Bounds
-        ' Make this full servern
+        ' Make this full screen
         If (PanelStart.Height > PBStart.Height) Then PBStart.Height = PanelStart.Height
         If (PanelStart.Width > PBStart.Width) Then PBStart.Width = PanelStart.Width
         WasPortrait = Screen.PrimaryScreen.Bounds.Width < Screen.PrimaryScreen.Bounds.Height
@@ -520,7 +520,7 @@ Partial Public Class FrmMain
             sw = New System.IO.StreamWriter(localfile)
             Dim line As String = sr.ReadLine
             Dim bytecount As Integer = Nothing
-            Dim tb As Integer = Nothing
+            Dim LineCount As Integer = Nothing
             Dim MyVals() As String
             PBDownload.Maximum = filesize
             ' Reading stops at end of stream (ReadLine gives Nothing, which equals "") or at the
@@ -536,11 +536,11 @@ Partial Public Class FrmMain
                 ' The count adds 2 per line for CR/LF and is capped at the bar's maximum.
                 bytecount = bytecount + line.Length + 2
                 ' The bar redraws every 10th line unless the file is under 100 bytes.
-                If (filesize < 100) OrElse ((tb Mod 10) = 0) Then PBDownload.Value = Math.Min(bytecount, PBDownload.Maximum)
+                If (filesize < 100) OrElse ((LineCount Mod 10) = 0) Then PBDownload.Value = Math.Min(bytecount, PBDownload.Maximum)
                 Application.DoEvents()
                 sw.WriteLine(line)
                 line = sr.ReadLine
-                tb = tb + 1
+                LineCount = LineCount + 1
             End While
             'Close the files
             sr.Close()

@@ -6,11 +6,11 @@ Partial Public Class FrmMain
         'HoleNo is the index into the hole array
 
         Dim ii As Integer, p1, p2 As Point
-        Dim TeeLine(), DrawLine(), FairwayLine(), RoughLine(), PathLine() As Point
+        Dim TeeLine(), GreenLine(), FairwayLine(), RoughLine(), PathLine() As Point
         Dim Img As Graphics
-        Dim White, Green As SolidBrush
+        Dim GreenFill, GreenEdge As SolidBrush
         Dim FrontSize As Integer
-        Dim glf As Integer
+        Dim PenWidth As Integer
 
         'set picturebox top to below sky
         If Is3D Then
@@ -27,34 +27,34 @@ Partial Public Class FrmMain
 
         Dim TeeCentre As Point
 
-        Dim ArrowPoints(4) As PointType
+        Dim TeeCorners(4) As PointType
         ' Easting and Northing are in kilometres (PointDist multiplies by 1000 for metres), so
         ' Dist / 15 metres becomes kilometres here. For example, a 450 m hole gives 30 m, or 0.03.
         Dim R As Double = Holes(HoleNo).Dist / 15 * 0.001
         ' This is the angle, in radians, that each tee corner sits off the tee-to-drive line.
-        Dim X As Double = 0.3490658503988659
+        Dim CornerAngle As Double = 0.3490658503988659
         Dim Theta As Double = Math.Atan2(Holes(HoleNo).Drive.Northing - Holes(HoleNo).Tee.Northing, Holes(HoleNo).Drive.Easting - Holes(HoleNo).Tee.Easting)
-        ' The four corners sit at Theta + X, Theta - X and the two opposite directions, which
-        ' gives a quadrilateral around the tee. Each corner's R and Theta are read below, after
+        ' The four corners sit at Theta + CornerAngle, Theta - CornerAngle and the two opposite
+        ' directions, which gives a quadrilateral around the tee. Each corner's R and Theta are read below, after
         ' WorkOutCoords.
-        ArrowPoints(0).Northing = Holes(HoleNo).Tee.Northing + R * Math.Sin(Theta + X)
-        ArrowPoints(0).Easting = Holes(HoleNo).Tee.Easting + R * Math.Cos(Theta + X)
-        WorkOutCoords(ArrowPoints(0), Greens(HoleNo).MidPoint)
-        ArrowPoints(1).Northing = Holes(HoleNo).Tee.Northing + R * Math.Sin(Theta - X)
-        ArrowPoints(1).Easting = Holes(HoleNo).Tee.Easting + R * Math.Cos(Theta - X)
-        WorkOutCoords(ArrowPoints(1), Greens(HoleNo).MidPoint)
-        ArrowPoints(2).Northing = Holes(HoleNo).Tee.Northing - R * Math.Sin(Theta + X)
-        ArrowPoints(2).Easting = Holes(HoleNo).Tee.Easting - R * Math.Cos(Theta + X)
-        WorkOutCoords(ArrowPoints(2), Greens(HoleNo).MidPoint)
-        ArrowPoints(3).Northing = Holes(HoleNo).Tee.Northing - R * Math.Sin(Theta - X)
-        ArrowPoints(3).Easting = Holes(HoleNo).Tee.Easting - R * Math.Cos(Theta - X)
-        WorkOutCoords(ArrowPoints(3), Greens(HoleNo).MidPoint)
+        TeeCorners(0).Northing = Holes(HoleNo).Tee.Northing + R * Math.Sin(Theta + CornerAngle)
+        TeeCorners(0).Easting = Holes(HoleNo).Tee.Easting + R * Math.Cos(Theta + CornerAngle)
+        WorkOutCoords(TeeCorners(0), Greens(HoleNo).MidPoint)
+        TeeCorners(1).Northing = Holes(HoleNo).Tee.Northing + R * Math.Sin(Theta - CornerAngle)
+        TeeCorners(1).Easting = Holes(HoleNo).Tee.Easting + R * Math.Cos(Theta - CornerAngle)
+        WorkOutCoords(TeeCorners(1), Greens(HoleNo).MidPoint)
+        TeeCorners(2).Northing = Holes(HoleNo).Tee.Northing - R * Math.Sin(Theta + CornerAngle)
+        TeeCorners(2).Easting = Holes(HoleNo).Tee.Easting - R * Math.Cos(Theta + CornerAngle)
+        WorkOutCoords(TeeCorners(2), Greens(HoleNo).MidPoint)
+        TeeCorners(3).Northing = Holes(HoleNo).Tee.Northing - R * Math.Sin(Theta - CornerAngle)
+        TeeCorners(3).Easting = Holes(HoleNo).Tee.Easting - R * Math.Cos(Theta - CornerAngle)
+        WorkOutCoords(TeeCorners(3), Greens(HoleNo).MidPoint)
 
         ReDim TeeLine(4)
-        TeeLine(0) = GetPoint(ArrowPoints(0).R, ArrowPoints(0).Theta + Angle)
-        TeeLine(1) = GetPoint(ArrowPoints(1).R, ArrowPoints(1).Theta + Angle)
-        TeeLine(2) = GetPoint(ArrowPoints(2).R, ArrowPoints(2).Theta + Angle)
-        TeeLine(3) = GetPoint(ArrowPoints(3).R, ArrowPoints(3).Theta + Angle)
+        TeeLine(0) = GetPoint(TeeCorners(0).R, TeeCorners(0).Theta + Angle)
+        TeeLine(1) = GetPoint(TeeCorners(1).R, TeeCorners(1).Theta + Angle)
+        TeeLine(2) = GetPoint(TeeCorners(2).R, TeeCorners(2).Theta + Angle)
+        TeeLine(3) = GetPoint(TeeCorners(3).R, TeeCorners(3).Theta + Angle)
         ' Repeating the first corner closes the outline for DrawLines.
         TeeLine(4) = TeeLine(0)
 
@@ -89,8 +89,8 @@ Partial Public Class FrmMain
             Img.FillPolygon(New SolidBrush(Color.FromArgb(25, 114, 25)), RoughLine)
         End If
 
-        Green = New SolidBrush(Color.FromArgb(0, 64, 0))
-        White = New SolidBrush(Color.FromArgb(125, 255, 125))
+        GreenEdge = New SolidBrush(Color.FromArgb(0, 64, 0))
+        GreenFill = New SolidBrush(Color.FromArgb(125, 255, 125))
 
         Dim t As Integer
         ' Paths are 1-based. Sand traps get their own pass first so paths, tees and fairways paint
@@ -168,12 +168,12 @@ Partial Public Class FrmMain
         Img.FillPolygon(New SolidBrush(Color.FromArgb(66, 125, 35)), TeeLine)
         Img.DrawLines(New Pen(Color.FromArgb(0, 0, 0), 1), TeeLine)
 
-        ReDim DrawLine(Greens(HoleNo).PointCount)
+        ReDim GreenLine(Greens(HoleNo).PointCount)
 
         MidDist = PointDist(MyPoint, Greens(CurrentHole).MidPoint)
 
         For ii = 1 To Greens(HoleNo).PointCount
-            DrawLine(ii) = GetPoint(Greens(HoleNo).Points(ii).R, Greens(HoleNo).Points(ii).Theta + Angle)
+            GreenLine(ii) = GetPoint(Greens(HoleNo).Points(ii).R, Greens(HoleNo).Points(ii).Theta + Angle)
 
             'calculate front and back dist
             Dim tempdist As Object = PointDist(Greens(HoleNo).Points(ii), MyPoint)
@@ -181,50 +181,50 @@ Partial Public Class FrmMain
             ' nearest and farthest green edge points from the player.
             If (ii = 1) OrElse (tempdist < FrontDist) Then
                 FrontDist = tempdist
-                Front = DrawLine(ii)
+                Front = GreenLine(ii)
             End If
             If (ii = 1) OrElse (tempdist > BackDist) Then
                 BackDist = tempdist
-                back = DrawLine(ii)
+                back = GreenLine(ii)
             End If
         Next
         ' If drawing the green fails, the error is absorbed after a forced collection, so the
         ' markers and shots still draw.
         Try
-            Img.FillPolygon(White, DrawLine)    'fill first as pensize different
-            DrawLine(0) = DrawLine(1)
+            Img.FillPolygon(GreenFill, GreenLine)    'fill first as pensize different
+            GreenLine(0) = GreenLine(1)
             ' The green outline gets thinner as Range grows: under 50 it is 6, 50–100 it is 5,
-            ' above 100 it is 3, and above 200 it is 2. glf is an Integer, so halving it in 2D
+            ' above 100 it is 3, and above 200 it is 2. PenWidth is an Integer, so halving it in 2D
             ' rounds to even: 5 and 3 both become 2, 6 becomes 3, and 2 becomes 1.
-            glf = 5
-            If Range < 50 Then glf = 6
-            If Range > 100 Then glf = 3
-            If Range > 200 Then glf = 2
-            If Not Is3D Then glf /= 2
-            Img.DrawLines(New Pen(Color.FromArgb(0, 64, 0), glf), DrawLine)
+            PenWidth = 5
+            If Range < 50 Then PenWidth = 6
+            If Range > 100 Then PenWidth = 3
+            If Range > 200 Then PenWidth = 2
+            If Not Is3D Then PenWidth /= 2
+            Img.DrawLines(New Pen(Color.FromArgb(0, 64, 0), PenWidth), GreenLine)
         Catch ex As Exception
             GC.Collect()
             GC.WaitForPendingFinalizers()
         End Try
-        ' For example, Range 100 with both ratios at 1 gives FrontSize 4 + 5 + 1 = 10 and glf
-        ' CInt(2.33) = 2. In 2D the cross half-width is 2 × glf.
+        ' For example, Range 100 with both ratios at 1 gives FrontSize 4 + 5 + 1 = 10 and PenWidth
+        ' CInt(2.33) = 2. In 2D the cross half-width is 2 × PenWidth.
         FrontSize = CInt(4 + (300 - Range) / 40 + ScreenXRatio)
-        glf = CInt((300 - Range) / 150 + ScreenYRatio)
-        If Not Is3D Then FrontSize = glf * 2
+        PenWidth = CInt((300 - Range) / 150 + ScreenYRatio)
+        If Not Is3D Then FrontSize = PenWidth * 2
         ' Front and back crosses are drawn only while the player is beyond the green's MaxDist.
         ' The middle cross is always drawn.
         If MyPoint.R > Greens(CurrentHole).MaxDist Then
-            Img.DrawLine(New Pen(Color.Yellow, glf), Front.X - FrontSize, Front.Y, Front.X + FrontSize, Front.Y)
-            Img.DrawLine(New Pen(Color.Yellow, glf), Front.X, Front.Y - glf * 2, Front.X, Front.Y + glf * 2)
+            Img.DrawLine(New Pen(Color.Yellow, PenWidth), Front.X - FrontSize, Front.Y, Front.X + FrontSize, Front.Y)
+            Img.DrawLine(New Pen(Color.Yellow, PenWidth), Front.X, Front.Y - PenWidth * 2, Front.X, Front.Y + PenWidth * 2)
             If CBXDists.SelectedIndex < 2 Then
                 DrawOnScreenYardage(Img, Front, FrontDist, Color.Yellow, Centre.Y / 8, 4, 4)
             End If
-            Img.DrawLine(New Pen(LblBack.BackColor, glf), back.X - FrontSize, back.Y, back.X + FrontSize, back.Y)
-            Img.DrawLine(New Pen(LblBack.BackColor, glf), back.X, back.Y - glf * 2, back.X, back.Y + glf * 2)
+            Img.DrawLine(New Pen(LblBack.BackColor, PenWidth), back.X - FrontSize, back.Y, back.X + FrontSize, back.Y)
+            Img.DrawLine(New Pen(LblBack.BackColor, PenWidth), back.X, back.Y - PenWidth * 2, back.X, back.Y + PenWidth * 2)
             If CBXDists.SelectedIndex < 2 Then DrawOnScreenYardage(Img, back, BackDist, LblBack.BackColor, Centre.Y / 8, 4, 4)
         End If
-        Img.DrawLine(New Pen(Color.DarkSlateBlue, glf), Centre.X - FrontSize, Centre.Y, Centre.X + FrontSize, Centre.Y)
-        Img.DrawLine(New Pen(Color.DarkSlateBlue, glf), Centre.X, Centre.Y - glf * 2, Centre.X, Centre.Y + glf * 2)
+        Img.DrawLine(New Pen(Color.DarkSlateBlue, PenWidth), Centre.X - FrontSize, Centre.Y, Centre.X + FrontSize, Centre.Y)
+        Img.DrawLine(New Pen(Color.DarkSlateBlue, PenWidth), Centre.X, Centre.Y - PenWidth * 2, Centre.X, Centre.Y + PenWidth * 2)
         If CBXDists.SelectedIndex < 2 Then DrawOnScreenYardage(Img, Centre, MidDist, Color.DarkSlateBlue, Centre.Y / 8, 4, 4)
         ' The drive target and its distance show only on par 4+ holes before any shot is marked.
         If Holes(CurrentHole).MarkCount = 0 And Holes(CurrentHole).Par > 3 Then
@@ -237,16 +237,16 @@ Partial Public Class FrmMain
         Img.FillEllipse(New SolidBrush(Color.Yellow), p1.X - 2, p1.Y - 1, 5, 2)
         Img.FillEllipse(New SolidBrush(Color.Yellow), p2.X - 2, p2.Y - 1, 5, 2)
         'draw marker
-        Dim SnapCirc, Markpos As Point
+        Dim ShotPos, Markpos As Point
         Markpos = GetPoint(MyPoint.R, MyPoint.Theta + Angle)
         Img.FillEllipse(New SolidBrush(Color.Red), CInt(Markpos.X - 2 * ScreenXRatio), CInt(Markpos.Y - 1 * ScreenYRatio), CInt(5 * ScreenXRatio), CInt(3 * ScreenYRatio))
         For ii = 1 To Holes(CurrentHole).MarkCount
-            SnapCirc = GetPoint(Holes(CurrentHole).Marks(ii).Point.R, Holes(CurrentHole).Marks(ii).Point.Theta + Angle)
-            Img.FillEllipse(New SolidBrush(Color.White), CInt(SnapCirc.X - 2 * ScreenXRatio), CInt(SnapCirc.Y - 1 * ScreenYRatio), CInt(3 * ScreenXRatio), CInt(1 * ScreenYRatio))
+            ShotPos = GetPoint(Holes(CurrentHole).Marks(ii).Point.R, Holes(CurrentHole).Marks(ii).Point.Theta + Angle)
+            Img.FillEllipse(New SolidBrush(Color.White), CInt(ShotPos.X - 2 * ScreenXRatio), CInt(ShotPos.Y - 1 * ScreenYRatio), CInt(3 * ScreenXRatio), CInt(1 * ScreenYRatio))
             ' Marks are joined to each other. The first mark is not joined to the tee because p1
             ' is overwritten before any line is drawn.
-            If ii > 1 Then Img.DrawLine(New Pen(Color.White, 2), p1.X, p1.Y, SnapCirc.X, SnapCirc.Y)
-            p1 = SnapCirc
+            If ii > 1 Then Img.DrawLine(New Pen(Color.White, 2), p1.X, p1.Y, ShotPos.X, ShotPos.Y)
+            p1 = ShotPos
         Next
         ' The pink line from the last mark to the player shows only while the hole is unscored and
         ' the green has not been hit.
@@ -255,10 +255,10 @@ Partial Public Class FrmMain
             Img.DrawLine(New Pen(Color.Pink, 2), p1.X, p1.Y, Markpos.X, Markpos.Y)
         End If
         'Need to dispose of Brushes Etc else we get memory leaks
-        White.Dispose()
-        Green.Dispose()
+        GreenFill.Dispose()
+        GreenEdge.Dispose()
         Img.Dispose()
-        DrawLine = Nothing
+        GreenLine = Nothing
         ' Collecting after every frame keeps memory down, since this runs on every fly-over tick.
         GC.Collect()
         GC.WaitForPendingFinalizers()

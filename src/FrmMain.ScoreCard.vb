@@ -17,7 +17,7 @@ Partial Public Class FrmMain
         Dim SBB, SBR As SolidBrush
         Dim TotDist As Double
         Dim TotDist2 As Double
-        Dim RedPen As Pen
+        Dim HeavyPen As Pen
         Dim Font2 As System.Drawing.Font
         Dim CellHeight As Single = ScoreCard.Height / 10
         ' These starting sizes are only kept by the landscape card. Its width holds 1.85 label
@@ -38,9 +38,9 @@ Partial Public Class FrmMain
         TotDist2 = 0
         SBB = New SolidBrush(Color.Black)
         SBR = New SolidBrush(Color.Red)
-        Dim Temp As String = "Yds"
+        Dim UnitsTitle As String = "Yds"
         If IsYards = False Then
-            Temp = "Mtrs"
+            UnitsTitle = "Mtrs"
         End If
 
         If ScoreCard.Image IsNot Nothing Then ScoreCard.Image.Dispose()
@@ -66,11 +66,11 @@ Partial Public Class FrmMain
                 SFormat.Alignment = StringAlignment.Center
                 SFormat.LineAlignment = StringAlignment.Center
                 g.DrawString("No", Font1, SBB, New RectangleF(Inset, Inset, CellWidth, CellHeight), SFormat)
-                g.DrawString(Temp, Font1, SBB, New RectangleF(Inset + (1 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
+                g.DrawString(UnitsTitle, Font1, SBB, New RectangleF(Inset + (1 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
                 g.DrawString("Par", Font1, SBB, New RectangleF(Inset + (2 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
                 g.DrawString("Sc", Font1, SBB, New RectangleF(Inset + (3 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
                 g.DrawString("No", Font1, SBB, New RectangleF(Inset + (4 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
-                g.DrawString(Temp, Font1, SBB, New RectangleF(Inset + (5 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
+                g.DrawString(UnitsTitle, Font1, SBB, New RectangleF(Inset + (5 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
                 g.DrawString("Par", Font1, SBB, New RectangleF(Inset + (6 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
                 g.DrawString("Sc", Font1, SBB, New RectangleF(Inset + (7 * CellWidth), Inset, CellWidth, CellHeight), SFormat)
                 For CurY = 1 To 9
@@ -113,28 +113,28 @@ Partial Public Class FrmMain
                 g.DrawString(GetTotalScore(False, 1, 18), Font2, SBB, New RectangleF(Inset + (7 * CellWidth), Inset + (11 * CellHeight), CellWidth, CellHeight), SFormat)
                 ' This is a black pen one unit wider than BlackPen, used for the heavier
                 ' separators.
-                RedPen = New Pen(Color.Black, ScreenXRatio + 1)
-                g.DrawRectangle(RedPen, Inset, Inset, ScoreCard.Width - Inset * 2, Rows * CellHeight)
+                HeavyPen = New Pen(Color.Black, ScreenXRatio + 1)
+                g.DrawRectangle(HeavyPen, Inset, Inset, ScoreCard.Width - Inset * 2, Rows * CellHeight)
                 ' The stats panel is sized inside the card's border so that, when it is visible, it
                 ' covers the scorecard.
-                PanelStats.Bounds = New Rectangle(Inset + RedPen.Width, Inset + RedPen.Width, ScoreCard.Width - Inset * 2 - RedPen.Width * 2, Rows * CellHeight - RedPen.Width * 2)
+                PanelStats.Bounds = New Rectangle(Inset + HeavyPen.Width, Inset + HeavyPen.Width, ScoreCard.Width - Inset * 2 - HeavyPen.Width * 2, Rows * CellHeight - HeavyPen.Width * 2)
 
                 ' Grid lines are drawn after the text and the fills so they stay on top of the
                 ' coloured score cells.
                 For CurY = 0 To Rows
                     g.DrawLine(BlackPen, Inset, Inset + (CurY * CellHeight), ScoreCard.Width - Inset, Inset + (CurY * CellHeight))
                 Next
-                g.DrawLine(RedPen, Inset, Inset + (1 * CellHeight), ScoreCard.Width - Inset, Inset + (1 * CellHeight))
+                g.DrawLine(HeavyPen, Inset, Inset + (1 * CellHeight), ScoreCard.Width - Inset, Inset + (1 * CellHeight))
                 ' The heavy rules sit under the header, above the nine-hole totals row and above
                 ' the overall row.
-                g.DrawLine(RedPen, Inset, Inset + ((Rows - 2) * CellHeight), ScoreCard.Width - Inset, Inset + ((Rows - 2) * CellHeight))
-                g.DrawLine(RedPen, Inset, Inset + ((Rows - 1) * CellHeight), ScoreCard.Width - Inset, Inset + ((Rows - 1) * CellHeight))
+                g.DrawLine(HeavyPen, Inset, Inset + ((Rows - 2) * CellHeight), ScoreCard.Width - Inset, Inset + ((Rows - 2) * CellHeight))
+                g.DrawLine(HeavyPen, Inset, Inset + ((Rows - 1) * CellHeight), ScoreCard.Width - Inset, Inset + ((Rows - 1) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 0.9F), Inset, Inset + (CellWidth * 0.9F), Inset + ((Rows - 2) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 2), Inset, Inset + (CellWidth * 2), Inset + ((Rows - 1) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 3), Inset, Inset + (CellWidth * 3), Inset + ((Rows - 1) * CellHeight))
                 ' This heavy vertical separates holes 1 to 9 from holes 10 to 18. It stops above
                 ' the overall row.
-                g.DrawLine(RedPen, Inset + (CellWidth * 4), Inset, Inset + (CellWidth * 4), Inset + ((Rows - 1) * CellHeight))
+                g.DrawLine(HeavyPen, Inset + (CellWidth * 4), Inset, Inset + (CellWidth * 4), Inset + ((Rows - 1) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 4.9F), Inset, Inset + (CellWidth * 4.9F), Inset + ((Rows - 2) * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 6), Inset, Inset + (CellWidth * 6), Inset + (Rows * CellHeight))
                 g.DrawLine(BlackPen, Inset + (CellWidth * 7), Inset, Inset + (CellWidth * 7), Inset + (Rows * CellHeight))
@@ -175,12 +175,12 @@ Partial Public Class FrmMain
                 ' switch back to centred text.
                 SFormat.Alignment = StringAlignment.Far
                 g.DrawString("Hole", Font1, SBB, New RectangleF(Inset + 1, Inset + 0, ColWidth - Inset - 2, CellHeight), SFormat)
-                g.DrawString(Temp, Font1, SBB, New RectangleF(Inset + 1, Inset + (1 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
+                g.DrawString(UnitsTitle, Font1, SBB, New RectangleF(Inset + 1, Inset + (1 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
                 g.DrawString("Par", Font1, SBB, New RectangleF(Inset + 1, Inset + (2 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
                 g.DrawString("Score", Font1, SBB, New RectangleF(Inset + 1, Inset + (3 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
 
                 g.DrawString("Hole", Font1, SBB, New RectangleF(Inset + 1, Inset + (5 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
-                g.DrawString(Temp, Font1, SBB, New RectangleF(Inset + 1, Inset + (6 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
+                g.DrawString(UnitsTitle, Font1, SBB, New RectangleF(Inset + 1, Inset + (6 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
                 g.DrawString("Par", Font1, SBB, New RectangleF(Inset + 1, Inset + (7 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
                 g.DrawString("Score", Font1, SBB, New RectangleF(Inset + 1, Inset + (8 * CellHeight), ColWidth - Inset - 2, CellHeight), SFormat)
 
@@ -211,17 +211,17 @@ Partial Public Class FrmMain
                     End If
                 Next
                 ' Short conversion rounds the Out/In cell width to whole pixels.
-                Dim CurST As Short = CellWidth * 1.4
+                Dim TotalsWidth As Short = CellWidth * 1.4
                 ' Landscape shows only the Out and In totals. There is no overall row.
-                g.DrawString("Out", Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (0 * CellHeight), CurST, CellHeight), SFormat)
-                g.DrawString(DistStr(TotDist, True), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (1 * CellHeight), CurST, CellHeight), SFormat)
-                g.DrawString(GetTotalScore(True, 1, 9), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (2 * CellHeight), CurST, CellHeight), SFormat)
-                g.DrawString(GetTotalScore(False, 1, 9), Font2, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (3 * CellHeight), CurST, CellHeight), SFormat)
+                g.DrawString("Out", Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (0 * CellHeight), TotalsWidth, CellHeight), SFormat)
+                g.DrawString(DistStr(TotDist, True), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (1 * CellHeight), TotalsWidth, CellHeight), SFormat)
+                g.DrawString(GetTotalScore(True, 1, 9), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (2 * CellHeight), TotalsWidth, CellHeight), SFormat)
+                g.DrawString(GetTotalScore(False, 1, 9), Font2, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (3 * CellHeight), TotalsWidth, CellHeight), SFormat)
 
-                g.DrawString("In", Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (5 * CellHeight), CurST, CellHeight), SFormat)
-                g.DrawString(DistStr(TotDist2, True), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (6 * CellHeight), CurST, CellHeight), SFormat)
-                g.DrawString(GetTotalScore(True, 10, 18), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (7 * CellHeight), CurST, CellHeight), SFormat)
-                g.DrawString(GetTotalScore(False, 10, 18), Font2, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (8 * CellHeight), CurST, CellHeight), SFormat)
+                g.DrawString("In", Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (5 * CellHeight), TotalsWidth, CellHeight), SFormat)
+                g.DrawString(DistStr(TotDist2, True), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (6 * CellHeight), TotalsWidth, CellHeight), SFormat)
+                g.DrawString(GetTotalScore(True, 10, 18), Font1, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (7 * CellHeight), TotalsWidth, CellHeight), SFormat)
+                g.DrawString(GetTotalScore(False, 10, 18), Font2, SBB, New RectangleF(ColWidth + 1 + (9 * CellWidth), Inset + (8 * CellHeight), TotalsWidth, CellHeight), SFormat)
 
 
         End Select

@@ -87,38 +87,38 @@ Partial Public Class FrmMain
 
     Private Sub ScoreCard_MouseDown(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles ScoreCard.MouseDown
         CBXScoreFix.Hide()
-        Dim i As Int16
-        Dim j, x As Integer
-        Dim Xint, YInt As Double
+        Dim Inset As Int16
+        Dim Rows, HoleNo As Integer
+        Dim RowHeight, ColumnWidth As Double
         Dim screenRect As Rectangle
         screenRect = Screen.PrimaryScreen.Bounds
 
         If screenRect.Height > Screen.PrimaryScreen.Bounds.Width Then
 
-            i = 5 * ScreenXRatio
-            j = 12
-            Xint = (ScoreCard.Height - i * 2) / j
-            YInt = (ScoreCard.Width - i * 2) / 8
-            x = 1 + Math.Floor((e.Y - (i + Xint)) / Xint)
+            Inset = 5 * ScreenXRatio
+            Rows = 12
+            RowHeight = (ScoreCard.Height - Inset * 2) / Rows
+            ColumnWidth = (ScoreCard.Width - Inset * 2) / 8
+            HoleNo = 1 + Math.Floor((e.Y - (Inset + RowHeight)) / RowHeight)
 
             ' Only the nine hole rows hold scores; the header and totals rows open nothing.
-            If x < 1 Or x > 9 Then
-                x = -1
-            ElseIf e.X > i + 3 * YInt And e.X < i + 4 * YInt Then
-                x = x + 0
-            ElseIf e.X > i + 7 * YInt And e.X < i + 8 * YInt Then
-                x = x + 9
+            If HoleNo < 1 Or HoleNo > 9 Then
+                HoleNo = -1
+            ElseIf e.X > Inset + 3 * ColumnWidth And e.X < Inset + 4 * ColumnWidth Then
+                HoleNo = HoleNo + 0
+            ElseIf e.X > Inset + 7 * ColumnWidth And e.X < Inset + 8 * ColumnWidth Then
+                HoleNo = HoleNo + 9
             Else
-                x = -1
+                HoleNo = -1
             End If
 
-            If x > 0 And x <= 18 Then
-                CBXScoreFix.Tag = x
-                CBXScoreFix.SelectedIndex = Holes(x).Score
-                If x > 9 Then
-                    CBXScoreFix.Left = (i + 6.2 * YInt)
+            If HoleNo > 0 And HoleNo <= 18 Then
+                CBXScoreFix.Tag = HoleNo
+                CBXScoreFix.SelectedIndex = Holes(HoleNo).Score
+                If HoleNo > 9 Then
+                    CBXScoreFix.Left = (Inset + 6.2 * ColumnWidth)
                 Else
-                    CBXScoreFix.Left = (i + 2.5 * YInt)
+                    CBXScoreFix.Left = (Inset + 2.5 * ColumnWidth)
                 End If
                 CBXScoreFix.Top = e.Y
                 CBXScoreFix.Show()
