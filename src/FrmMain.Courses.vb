@@ -443,7 +443,7 @@ Partial Public Class FrmMain
 
         If Y < -10 - Greens(CurrentHole).MaxDist Then
 
-            Dim vy
+            Dim vy As Double
             vx = Math.Abs(Y + Greens(CurrentHole).MaxDist + 10)
             vy = 1 + vx * (9 / Holes(CurrentHole).Dist)
             If vy < 1 Then vy = 1

@@ -10,7 +10,7 @@ Partial Public Class FrmMain
         End If
         Dim Found As Boolean
         Dim i As Integer
-        Dim Reverse As Object
+        Dim Reverse As Boolean
         Dim Rate As Integer
         Dim PortNo As Integer = 0
         Rate = 4800
@@ -212,8 +212,8 @@ Partial Public Class FrmMain
                     If (myvals(0) = "5") Then
                         Dim HoleNo As Short
                         If ((CInt(myvals(1)) > 0) AndAlso (CInt(myvals(1)) < 19)) Then
-                            HoleNo = CShort(CInt(myvals(1)))
-                            Holes(HoleNo).Score = CShort(CInt(myvals(2)))
+                            HoleNo = CShort(myvals(1))
+                            Holes(HoleNo).Score = CShort(myvals(2))
                             If (Holes(HoleNo).Score > 0 And HoleNo < 18) Then
                                 ' Score lines are in hole order, so CurrentHole ends one past the
                                 ' last scored hole. A score on hole 18 does not advance it.
@@ -225,8 +225,8 @@ Partial Public Class FrmMain
                     If (myvals(0) = "9") Then
                         Dim HoleNo As Short, MarkNo As Short
                         If ((CInt(myvals(1)) > 0) AndAlso (CInt(myvals(1)) < 19)) Then
-                            HoleNo = CShort(CInt(myvals(1)))
-                            MarkNo = CShort(CInt(myvals(2)))
+                            HoleNo = CShort(myvals(1))
+                            MarkNo = CShort(myvals(2))
                             'Redim preserve
                             Holes(HoleNo).MarkCount = MarkNo
                             ReDim Preserve Holes(HoleNo).Marks(Holes(HoleNo).MarkCount)
@@ -241,7 +241,7 @@ Partial Public Class FrmMain
                             If (myvals.Length > 6) Then
                                 Holes(HoleNo).Marks(MarkNo).Lie = CInt(Val(myvals(6)))
                             Else
-                                Holes(HoleNo).Marks(MarkNo).Lie = 2
+                                Holes(HoleNo).Marks(MarkNo).Lie = shots.LieType.Fairway
                             End If
                             WorkOutCoords(Holes(HoleNo).Marks(MarkNo).Point, Greens(HoleNo).MidPoint)
                         End If
@@ -308,13 +308,12 @@ Partial Public Class FrmMain
                 relpar = CShort(relpar + (Holes(HoleNo).Score - Holes(HoleNo).Par))
             End If
         Next
-        Dim NextHeader As String = "", MarkDist As Double
+        Dim MarkDist As Double
         ' The header is 0,course,date,OA date,blank,holes scored,strokes,relative to par. The date
         ' is always written day first.
         mysw.WriteLine("0," + CurrentCourse + "," + RoundStart.ToString("dd/MM/yyyy") + "," + RoundStart.ToOADate.ToString("0.0000") + ",," + scores.ToString + "," + strokes.ToString + "," + relpar.ToString)
         mysw.WriteLine("1," + clubstatus)
         For HoleNo = 1 To 18
-            NextHeader = "0"
             ' All 18 score lines are written, including zeros, which the reload reads back as
             ' unplayed.
             mysw.WriteLine("5," + HoleNo.ToString + "," + Holes(HoleNo).Score.ToString + ",0," + Holes(HoleNo).Par.ToString + "," + Holes(HoleNo).Dist.ToString("0"))
@@ -519,8 +518,8 @@ Partial Public Class FrmMain
             ' create the local file
             sw = New System.IO.StreamWriter(localfile)
             Dim line As String = sr.ReadLine
-            Dim bytecount As Integer = Nothing
-            Dim LineCount As Integer = Nothing
+            Dim bytecount As Integer
+            Dim LineCount As Integer
             Dim MyVals() As String
             PBDownload.Maximum = filesize
             ' Reading stops at end of stream (ReadLine gives Nothing, which equals "") or at the

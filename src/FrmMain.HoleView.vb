@@ -176,7 +176,7 @@ Partial Public Class FrmMain
             GreenLine(ii) = GetPoint(Greens(HoleNo).Points(ii).R, Greens(HoleNo).Points(ii).Theta + Angle)
 
             'calculate front and back dist
-            Dim tempdist As Object = PointDist(Greens(HoleNo).Points(ii), MyPoint)
+            Dim tempdist As Double = PointDist(Greens(HoleNo).Points(ii), MyPoint)
             ' On the first point, both Front and Back are seeded. After that they track the
             ' nearest and farthest green edge points from the player.
             If (ii = 1) OrElse (tempdist < FrontDist) Then

@@ -27,7 +27,6 @@ Partial Public Class FrmMain
         Dim Inset As Short = 5 * ScreenXRatio
         Dim ColWidth As Short = CellWidth * 1.85
         Dim CurY As Short
-        Dim CurX As Double
 
         Dim Font1 As New System.Drawing.Font("Tahoma", 10, Drawing.FontStyle.Regular)
         Font2 = New System.Drawing.Font("Tahoma", 10, Drawing.FontStyle.Bold)

@@ -90,10 +90,8 @@ Partial Public Class FrmMain
         Dim Inset As Int16
         Dim Rows, HoleNo As Integer
         Dim RowHeight, ColumnWidth As Double
-        Dim screenRect As Rectangle
-        screenRect = Screen.PrimaryScreen.Bounds
 
-        If screenRect.Height > Screen.PrimaryScreen.Bounds.Width Then
+        If Screen.PrimaryScreen.Bounds.Height > Screen.PrimaryScreen.Bounds.Width Then
 
             Inset = 5 * ScreenXRatio
             Rows = 12
@@ -325,7 +323,7 @@ Partial Public Class FrmMain
     End Sub
     Private Sub BtnScore_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BtnScore12.Click, BtnScore11.Click, BtnScore10.Click, BtnScore9.Click, BtnScore8.Click, BtnScore7.Click, BtnScore6.Click, BtnScore5.Click, BtnScore4.Click, BtnScore3.Click, BtnScore2.Click, BtnScore1.Click
         Dim n As Integer
-        n = CType(CType(sender, Button).Text.ToString, Integer)
+        n = CInt(CType(sender, Button).Text)
         Holes(CurrentHole).Score = n
         If CurrentHole < 18 Then
             BtnScoreCardOK.Text = "Hole " & (CurrentHole + 1).ToString
@@ -461,8 +459,8 @@ Partial Public Class FrmMain
 
     End Function
     Public Sub LockScreen()
-        keybd_event(&H85, CByte(0), 4, 0)
-        keybd_event(&H85, CByte(0), 2, 0)
+        keybd_event(&H85, 0, 4, 0)
+        keybd_event(&H85, 0, 2, 0)
     End Sub
 
 
