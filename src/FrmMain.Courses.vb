@@ -25,7 +25,7 @@ Partial Public Class FrmMain
             Application.DoEvents()
             If RbtMark.Checked Then CBXRecord.SelectedIndex = 1 Else CBXRecord.SelectedIndex = 0
 
-            LblCourse.Text = Capetalise(LVCourses.Items(LVCourses.SelectedIndices(0)).Text)
+            LblCourse.Text = Capitalise(LVCourses.Items(LVCourses.SelectedIndices(0)).Text)
             CurrentCourse = LVCourses.Items(LVCourses.SelectedIndices(0)).SubItems(1).Text
             LoadCourseFile(AppPath & "courses\" & CurrentCourse & ".dat")
             SlideMenuPanel(False, PanelSelectCourse, False)

@@ -174,7 +174,7 @@ Partial Public Class FrmMain
             If Words(0) = "$GPGGA" AndAlso Words.Length > 8 AndAlso Val(Words(6)) > 0 Then
                 LatAt = 2
                 Qual = Words(6)
-                Satelites = CInt(Val(Words(7)))
+                Satellites = CInt(Val(Words(7)))
                 HDOP = Val(Words(8))
                 ' HDOP 1 or better shows as 99%, HDOP 2 as 50%.
                 SatQuality = Math.Min(99, 100 / HDOP)
@@ -494,7 +494,7 @@ Partial Public Class FrmMain
 
     End Function
 
-    Sub Downloadfile(ByVal localfile As String, ByVal downloadUrl As String, ByValFileType As Int32)
+    Sub Downloadfile(ByVal localfile As String, ByVal downloadUrl As String, ByVal FileType As Int32)
         PanelDownloadProgress.Show()
         PanelDownloadProgress.BringToFront()
         BtnDownloadOK.Hide()
@@ -527,7 +527,7 @@ Partial Public Class FrmMain
             While Not line = ""
                 ' Type 0 is a listing with fields separated by |. The first field is cut down to a
                 ' bare file name.
-                If (ByValFileType = 0) Then
+                If (FileType = 0) Then
                     MyVals = line.Split("|"c)
                     MyVals(0) = System.IO.Path.GetFileNameWithoutExtension(MyVals(0))
                     LVDownloads.Items.Add(New ListViewItem(MyVals))
@@ -570,7 +570,7 @@ Partial Public Class FrmMain
         Array.Sort(files)
         For Each course As String In files
             ' The first column is the display name and the second keeps the raw file name.
-            Dim lvtmp() As String = {Capetalise(IO.Path.GetFileNameWithoutExtension(course)), IO.Path.GetFileNameWithoutExtension(course)}
+            Dim lvtmp() As String = {Capitalise(IO.Path.GetFileNameWithoutExtension(course)), IO.Path.GetFileNameWithoutExtension(course)}
             LVCourses.Items.Add(New ListViewItem(lvtmp))
         Next
         If (LVCourses.Items.Count > 0) Then
@@ -583,18 +583,18 @@ Partial Public Class FrmMain
         BtnSelectCourse.Enabled = LVCourses.Items.Count > 0
     End Sub
 
-    Function Capetalise(ByVal What As String) As String
+    Function Capitalise(ByVal What As String) As String
 
-        Capetalise = ""
+        Capitalise = ""
         ' LastChar starts as a space, so the first letter is capitalised. For example,
         ' st_andrews_OLD becomes St Andrews Old.
         What = What.Replace("_", " ").ToLower
         Dim LastChar As Char = " "
         For Each C As Char In What.ToCharArray
             If (LastChar = " ") Then
-                Capetalise = Capetalise + C.ToString.ToUpper
+                Capitalise = Capitalise + C.ToString.ToUpper
             Else
-                Capetalise = Capetalise + C
+                Capitalise = Capitalise + C
             End If
             LastChar = C
         Next

@@ -305,7 +305,7 @@ Partial Public Class FrmMain
     ''' </summary>
     Public SatFix() As Boolean
     Public TickCount As Integer
-    Public Satelites As Integer
+    Public Satellites As Integer
     Public SatQuality As Double
     Public LastLine As String
     Public DateStr As String

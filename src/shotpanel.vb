@@ -10,7 +10,7 @@ Public Class shotpanel
     Public dx As Double
     Public dy As Double
 
-    Public Sub Panel3_Click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Public Sub ShotPanel_Click(ByVal sender As Object, ByVal e As System.EventArgs)
         shots.HideScorePanels()
 
     End Sub

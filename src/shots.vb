@@ -36,7 +36,7 @@ Module shots
                 .innerpanel.Controls.Add(.clublabel)
                 .Outerpanel.Controls.Add(.innerpanel)
                 For Each Part As Control In New Control() {.Outerpanel, .innerpanel, .shotlabel, .clublabel}
-                    AddHandler Part.Click, AddressOf ShotPanels(i).Panel3_Click
+                    AddHandler Part.Click, AddressOf ShotPanels(i).ShotPanel_Click
                 Next
                 frmmain.Controls.Add(.Outerpanel)
                 .Outerpanel.BringToFront()

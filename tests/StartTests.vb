@@ -28,7 +28,7 @@ Public Class StartTests
         Dim Last() As String = File.ReadAllLines(Path.Combine(BinPath, "track.nmea")).Last().Split(","c)
         Assert.AreEqual(f.ConvertLongLatToDouble(Val(Last(3))), f.MyPoint.Lat, 0.000001)
         Assert.AreEqual(-f.ConvertLongLatToDouble(Val(Last(5))), f.MyPoint.Lon, 0.000001)
-        Assert.AreEqual(8, f.Satelites)
+        Assert.AreEqual(8, f.Satellites)
         Assert.AreEqual("GPS 99%", f.LblGPS.Text)
     End Sub
 
