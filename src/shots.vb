@@ -48,7 +48,7 @@ Module shots
     ''' <summary>
     ''' Lies are numbered 1 to 7; any other value shows as "?".
     ''' </summary>
-    Function GetLieStr(ByVal LieIndex As Integer)
+    Function GetLieStr(ByVal LieIndex As Integer) As String
         If LieIndex = 1 Then Return "Tee"
         If LieIndex = 2 Then Return "Fairway"
         If LieIndex = 3 Then Return "Rough"
